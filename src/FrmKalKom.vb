@@ -40,8 +40,9 @@ Public Class FrmKalKom
         If Globalne.sSystem = "M" Then
 
         Else
-            ' Strips the "file:\" prefix so the path can be used with File and DataSet calls.
-            sPath = sPath.ToString.Replace("file:\", "")
+            ' Strips the file scheme ("file:\" on Windows, "file:" under Mono) so the path can be
+            ' used with File and DataSet calls.
+            sPath = sPath.ToString.Replace("file:\", "").Replace("file:", "")
         End If
 
         ' Must run after sPath is set, because Parametry reads its settings from that directory.

@@ -186,7 +186,7 @@ Public Class OdsetkiSkarbowe
       If Globalne.sSystem = "M" Then
 
       Else
-         sAppPath = sAppPath.ToString.Replace("file:\", "")
+         sAppPath = sAppPath.ToString.Replace("file:\", "").Replace("file:", "")
       End If
 
       ' Checks the application folder, then Baza, then Bazy, and the first match wins. If none is
