@@ -134,7 +134,7 @@ Partial Class frmLicencja
         Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOK.Location = New System.Drawing.Point(91, 216)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(100, 20)
+        Me.btnOK.Size = New System.Drawing.Size(100, 22)
         Me.btnOK.TabIndex = 13
         Me.btnOK.Text = "OK"
         '
@@ -156,7 +156,6 @@ Partial Class frmLicencja
         Me.Controls.Add(Me.lblVelriRel)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.tbxCopy)
-        Me.Menu = Me.mainMenu1
         Me.Name = "frmLicencja"
         Me.Text = "Licencja"
         Me.ResumeLayout(False)

@@ -47,7 +47,7 @@ Partial Class frmRejestTytulow
         Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOK.Location = New System.Drawing.Point(83, 277)
         Me.btnOK.Name = "btnOK"
-        Me.btnOK.Size = New System.Drawing.Size(72, 20)
+        Me.btnOK.Size = New System.Drawing.Size(72, 22)
         Me.btnOK.TabIndex = 1
         Me.btnOK.Text = "OK"
         '
@@ -60,7 +60,6 @@ Partial Class frmRejestTytulow
         Me.ControlBox = False
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.dgdRejestrTytulow)
-        Me.Menu = Me.mainMenu1
         Me.Name = "frmRejestTytulow"
         Me.Text = "Rejest Tytułów"
         Me.ResumeLayout(False)
