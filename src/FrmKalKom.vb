@@ -169,7 +169,7 @@ Public Class FrmKalKom
                 ' Number of reminders times the unit reminder cost from the settings.
                 dKosztyUpomnienia = CInt(Me.dudIloscUpomnienien.Text) * CDec(Me.tbxKosztyUpomnienia.Text)
                 tbxKosztyUpomnien.Text = Format(dKosztyUpomnienia, "##,###,##0.00")
-                tbxRazemNaleznosc.Text = Format(dZaPobranie + dKosztyUpomnienia, "##,###,##0.00")
+                tbxRazemNaleznosc.Text = Format(CDec(Me.tbxZaPobranie.Text) + dKosztyUpomnienia, "##,###,##0.00")
                 ' Read back from the text box so that the running total uses the fee after the
                 ' minimum is applied.
                 dWplata = Me.tbxZaPobranie.Text
