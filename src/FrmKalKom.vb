@@ -140,7 +140,7 @@ Public Class FrmKalKom
 
 
                 ' Counts both end days. Przypis on the 1st and wpływ on the 10th give 10 days.
-                iDniZwloki = DateDiff(DateInterval.Day, dtpDataPrzypisu.Value, dtpDataWplywu.Value) + 1
+                iDniZwloki = DateDiff(DateInterval.Day, dtpDataPrzypisu.Value.Date, dtpDataWplywu.Value.Date) + 1
 
                 If iDniZwloki > 0 Then
                     'Mam dni zwłoki

@@ -181,7 +181,8 @@ Public Class FrmKalKomTests
     <Fact>
     Public Sub ZapiszObliczenia_SkladaRaportIWlaczaZapisIWyslanie()
         Using frm As FrmKalKom = Uruchom()
-            Oblicz(frm, "1000", "1000,00", #11/15/2025#, #1/15/2026#)
+            ' Przypis later in its day than wpływ: the days are still counted by date alone.
+            Oblicz(frm, "1000", "1000,00", #11/15/2025 6:00:00 PM#, #1/15/2026 9:00:00 AM#)
             frm.tbxNrTytuluWykonawczego.Text = "15"
             frm.dudGrupa.Text = "B"
             Kliknij(frm, frm.btnZapiszObliczenia)
