@@ -2,8 +2,8 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Each job of the main window, run through its buttons and boxes the way a user runs it. Dates are
-''' set at midnight, as the register and the report read them back, over the shipped Baza files.
+''' Each job of the main window, run through its buttons and boxes the way a user runs it, over the
+''' shipped Baza files. Tests that change Rejestr.xml put the shipped empty register back.
 ''' </summary>
 Public Class FrmKalKomTests
 
@@ -214,6 +214,7 @@ Public Class FrmKalKomTests
 
     <Fact>
     Public Sub ZapiszOpis_TworzyRejestrPoprawiaTenSamNumerIDodajeInny()
+        Dim sPustyRejestr As String = IO.File.ReadAllText(sRejestr)
         IO.File.Delete(sRejestr)
         Try
             Using frm As FrmKalKom = Uruchom()
@@ -229,30 +230,34 @@ Public Class FrmKalKomTests
                 Assert.Equal(2, CzytajRejestr().Rows.Count)
             End Using
         Finally
-            IO.File.Delete(sRejestr)
+            IO.File.WriteAllText(sRejestr, sPustyRejestr)
         End Try
     End Sub
 
     <Fact>
-    Public Sub Rejestr_PokazujeTytulyWedlugNumeruWDziesieciuKolumnach()
-        IO.File.Delete(sRejestr)
+    Public Sub Rejestr_PustyNaStarciePotemTytulyWedlugNumeruWDziesieciuKolumnach()
+        Dim sPustyRejestr As String = IO.File.ReadAllText(sRejestr)
         Try
             Using frm As FrmKalKom = Uruchom()
-                ZapiszWRejestrze(frm, "20", "2000")
-                ZapiszWRejestrze(frm, "15", "1000")
                 Dim oWidok As DataView = Nothing
                 Dim iKolumny As Integer
-                OtworzDialog(frm, frm.btnRejestrTytulow, Sub(oDialog)
-                                                             Dim oSiatka As DataGrid = DirectCast(oDialog, frmRejestTytulow).dgdRejestrTytulow
-                                                             oWidok = oSiatka.DataSource
-                                                             iKolumny = oSiatka.TableStyles("dtRejestr").GridColumnStyles.Count
-                                                         End Sub)
+                Dim Pokaz = Sub() OtworzDialog(frm, frm.btnRejestrTytulow, Sub(oDialog)
+                                                                               Dim oSiatka As DataGrid = DirectCast(oDialog, frmRejestTytulow).dgdRejestrTytulow
+                                                                               oWidok = oSiatka.DataSource
+                                                                               iKolumny = oSiatka.TableStyles("dtRejestr").GridColumnStyles.Count
+                                                                           End Sub)
+                ' The shipped register opens empty before anything is saved.
+                Pokaz()
+                Assert.Equal(0, oWidok.Count)
+                ZapiszWRejestrze(frm, "20", "2000")
+                ZapiszWRejestrze(frm, "15", "1000")
+                Pokaz()
                 Assert.Equal(10, iKolumny)
                 Assert.Equal(15, CInt(oWidok(0).Item("NrTytuluWykonawczego")))
                 Assert.Equal(20, CInt(oWidok(1).Item("NrTytuluWykonawczego")))
             End Using
         Finally
-            IO.File.Delete(sRejestr)
+            IO.File.WriteAllText(sRejestr, sPustyRejestr)
         End Try
     End Sub
 
