@@ -82,10 +82,11 @@ Public Class OdsetkiSkarbowe
 
    Private Sub ZaladujDSOdsetki()
       Try
-         dsOdsetki.Clear()
+         dsOdsetki.Reset()
          dsOdsetki.ReadXml(FPathOdsetki)
-         ' Renames the first table so the "Odsetki" lookups work whatever the XML element is
-         ' called.
+         ' Reset drops the table that an earlier call renamed, so that the file is read into the
+         ' first table again. Renames the first table so the "Odsetki" lookups work whatever the
+         ' XML element is called.
          dsOdsetki.Tables(0).TableName = "Odsetki"
       Catch ex As ApplicationException
 

@@ -313,6 +313,17 @@ Public Class FrmKalKomTests
             Assert.False(frm.btnZapiszOpis.Enabled)
             Assert.False(frm.btnWyslijOpis.Enabled)
         End Using
+        ' One object read twice from a file whose rows are not named Odsetki; the program's folder
+        ' is searched before Baza.
+        Dim sInnyPlik As String = IO.Path.Combine(IO.Path.GetDirectoryName(sBaza), "Odsetki.xml")
+        IO.File.WriteAllText(sInnyPlik, IO.File.ReadAllText(IO.Path.Combine(sBaza, "Odsetki.xml")).Replace("Odsetki>", "Stawka>"))
+        Try
+            Dim oOdsetki As New OdsetkiSkarbowe
+            Assert.Equal("2026-01-01", oOdsetki.OstatniaAktualizacji())
+            Assert.Contains("2026-01-01 | 0,0274", oOdsetki.HistoriaZmianOdsetek())
+        Finally
+            IO.File.Delete(sInnyPlik)
+        End Try
     End Sub
 
     <Fact>
