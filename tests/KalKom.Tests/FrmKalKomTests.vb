@@ -215,7 +215,10 @@ Public Class FrmKalKomTests
     <Fact>
     Public Sub ZapiszOpis_TworzyRejestrPoprawiaTenSamNumerIDodajeInny()
         Dim sPustyRejestr As String = IO.File.ReadAllText(sRejestr)
+        Dim sParametry As String = IO.Path.Combine(sBaza, "Parametry.xml")
+        Dim sUstawienia As String = IO.File.ReadAllText(sParametry)
         IO.File.Delete(sRejestr)
+        IO.File.WriteAllText(sParametry, sUstawienia.Replace("<KodGUS>0000</KodGUS>", "<KodGUS>1436</KodGUS>"))
         Try
             Using frm As FrmKalKom = Uruchom()
                 ZapiszWRejestrze(frm, "20", "1000")
@@ -227,10 +230,16 @@ Public Class FrmKalKomTests
                 Assert.Equal(16.4D, CDec(oRejestr.Rows(0).Item("KwotaOdsetek")))
                 Assert.Equal("P01", oRejestr.Rows(0).Item("IdentyfikatorPoborcy"))
                 ZapiszWRejestrze(frm, "15", "1000")
-                Assert.Equal(2, CzytajRejestr().Rows.Count)
+                oRejestr = CzytajRejestr()
+                Assert.Equal(2, oRejestr.Rows.Count)
+                ' The office code comes from the settings, in the corrected row and in the new one.
+                For Each oWiersz As DataRow In oRejestr.Rows
+                    Assert.Equal("1436", oWiersz.Item("KodGUS"))
+                Next
             End Using
         Finally
             IO.File.WriteAllText(sRejestr, sPustyRejestr)
+            IO.File.WriteAllText(sParametry, sUstawienia)
         End Try
     End Sub
 
