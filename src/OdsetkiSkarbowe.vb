@@ -105,7 +105,7 @@ Public Class OdsetkiSkarbowe
             For i As Integer = dsOdsetki.Tables("Odsetki").Rows.Count - 1 To 0 Step -1
                ' Skips rates that start after the payment date, so row i is the rate in force on
                ' the payment day.
-               While FDataWplaty < CDate(dsOdsetki.Tables("Odsetki").Rows(i).Item("rozpocz"))
+               While i > 0 AndAlso FDataWplaty < CDate(dsOdsetki.Tables("Odsetki").Rows(i).Item("rozpocz"))
                   i -= 1
                End While
 
@@ -126,8 +126,8 @@ Public Class OdsetkiSkarbowe
 
                ' Earlier rates whose whole period lies after the assessment date add their full
                ' span, moving dataDo back each time.
-               i -= 1
-               While FDataPrzypisu < CDate(dsOdsetki.Tables("Odsetki").Rows(i).Item("rozpocz"))
+               If i > 0 Then i -= 1
+               While i > 0 AndAlso FDataPrzypisu < CDate(dsOdsetki.Tables("Odsetki").Rows(i).Item("rozpocz"))
                   dataOd = CDate(dsOdsetki.Tables("Odsetki").Rows(i).Item("rozpocz"))
                   FDniZwloki = DateDiff(DateInterval.Day, dataOd, dataDo)
                   FOstatecznyProcentOdsetek += FDniZwloki * CDec(dsOdsetki.Tables("Odsetki").Rows(i).Item("procent"))
@@ -135,7 +135,8 @@ Public Class OdsetkiSkarbowe
                   i -= 1
                End While
 
-               ' The oldest part runs from the assessment date to the start of the next rate.
+               ' The oldest part runs from the assessment date to the start of the next rate. Before
+               ' the first rate in the file, the first rate is used.
                dataOd = FDataPrzypisu
                FDniZwloki = DateDiff(DateInterval.Day, dataOd, dataDo)
                FOstatecznyProcentOdsetek += FDniZwloki * CDec(dsOdsetki.Tables("Odsetki").Rows(i).Item("procent"))

@@ -99,6 +99,12 @@ Public Class FrmKalKomTests
             ' 214 days at 0,0342, 365 at 0,0315 and 31 at 0,0274.
             Oblicz(frm, "1000", "1000,00", #6/1/2024#, #2/1/2026#)
             Assert.Equal("196,70", frm.tbxKwotaOdsetek.Text)
+            ' Before the first rate in the file (2020-01-01) the first rate runs on: 61 and 30 days
+            ' at 0,0219, from a przypis and from a wpływ before it.
+            Oblicz(frm, "1000", "1000,00", #12/1/2019#, #1/31/2020#)
+            Assert.Equal("13,40", frm.tbxKwotaOdsetek.Text)
+            Oblicz(frm, "1000", "1000,00", #6/1/2019#, #7/1/2019#)
+            Assert.Equal("6,60", frm.tbxKwotaOdsetek.Text)
         End Using
     End Sub
 
