@@ -490,15 +490,18 @@ Public Class FrmKalKom
     ''' Changing the amount again overwrites a payment that was edited earlier.
     ''' </summary>
     Private Sub tbxKwotaPrzypisu_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxKwotaPrzypisu.Validated
+        If tbxKwotaPrzypisu.Text = "" Then tbxKwotaPrzypisu.Text = "0"
         tbxKwotaPrzypisu.Text = Format(CDec(tbxKwotaPrzypisu.Text), "##0.00")
         tbxWplata.Text = Format(CDec(tbxKwotaPrzypisu.Text), "##0.00")
     End Sub
 
     Private Sub tbxInneWydatkiKalkulator_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxInneWydatkiKalkulator.Validated
+        If tbxInneWydatkiKalkulator.Text = "" Then tbxInneWydatkiKalkulator.Text = "0"
         tbxInneWydatkiKalkulator.Text = Format(CDec(tbxInneWydatkiKalkulator.Text), "##0.00")
     End Sub
 
     Private Sub tbxWplata_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxWplata.Validated
+        If tbxWplata.Text = "" Then tbxWplata.Text = "0"
         tbxWplata.Text = Format(CDec(tbxWplata.Text), "##0.00")
     End Sub
 

@@ -155,7 +155,7 @@ Public Class FrmKalKomTests
     End Sub
 
     <Fact>
-    Public Sub PolaKwot_PrzepuszczajaCyfryKlawiszeSterujaceIJedenPrzecinek()
+    Public Sub PolaKwot_PrzepuszczajaCyfryKlawiszeSterujaceIJedenPrzecinekAPustePoleToZero()
         Using frm As FrmKalKom = Uruchom()
             Dim oOnKeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Dim Odrzucony = Function(sTekst As String, cZnak As Char) As Boolean
@@ -170,6 +170,12 @@ Public Class FrmKalKomTests
             Assert.True(Odrzucony("12", "."c))
             Assert.True(Odrzucony("12", "a"c))
             Assert.True(Odrzucony("12,5", ","c))
+            Dim oOnValidated As Reflection.MethodInfo = GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each oPole As TextBox In {frm.tbxKwotaPrzypisu, frm.tbxWplata, frm.tbxInneWydatkiKalkulator}
+                oPole.Text = ""
+                oOnValidated.Invoke(oPole, New Object() {EventArgs.Empty})
+                Assert.Equal("0,00", oPole.Text)
+            Next
         End Using
     End Sub
 
