@@ -101,7 +101,7 @@ Public Class FrmKalKom
         If Me.tbxInneWydatkiKalkulator.Text = "" Then Me.tbxInneWydatkiKalkulator.Text = "0"
         If Me.dudIloscUpomnienien.Text = "" Then Me.dudIloscUpomnienien.Text = "0"
 
-        Me.tbxKwotaPrzypisu.Text.Replace(".", ",")
+        Me.tbxKwotaPrzypisu.Text = Me.tbxKwotaPrzypisu.Text.Replace(".", ",")
         ' Zero or negative amounts skip the calculation, which also keeps the divisions by
         ' dKwotaPrzypisu below away from zero.
         If CDec(Me.tbxKwotaPrzypisu.Text) > 0 Then
