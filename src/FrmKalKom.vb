@@ -330,7 +330,7 @@ Public Class FrmKalKom
                 ' BeginEdit/EndEdit apply all the field changes as one edit.
                 oDataRowTytul.BeginEdit()                                   'Edytuję
                 oDataRowTytul.Item("Grupa") = Me.dudGrupa.Text                       'Wpisuję grupę
-                oDataRowTytul.Item("KodGUS") = sKodGUS                       'Wpisuję kod urzędu skarbowego
+                oDataRowTytul.Item("KodGUS") = sKodGUS                      'Wpisuję kod urzędu skarbowego
                 oDataRowTytul.Item("IdentyfikatorPoborcy") = Me.tbxIdentyfikatorPoborcy.Text        'Wpisuję Identyfikator poborcy
                 oDataRowTytul.Item("DataWplywu") = Me.dtpDataWplywu.Value         'Wpisuję datę wpłaty
                 oDataRowTytul.Item("DataPrzypisu") = Me.dtpDataPrzypisu.Value     'Wpisuję datę przypisu
@@ -354,7 +354,7 @@ Public Class FrmKalKom
                 ' The key is set only on new rows; an existing row keeps its number.
                 oDataRowTytul.Item("NrTytuluWykonawczego") = CInt(Me.tbxNrTytuluWykonawczego.Text) 'Wpisuję numer tytułu
                 oDataRowTytul.Item("Grupa") = Me.dudGrupa.Text                       'Wpisuję grupę
-                oDataRowTytul.Item("KodGUS") = sKodGUS                       'Wpisuję kod urzędu skarbowego
+                oDataRowTytul.Item("KodGUS") = sKodGUS                      'Wpisuję kod urzędu skarbowego
                 oDataRowTytul.Item("IdentyfikatorPoborcy") = Me.tbxIdentyfikatorPoborcy.Text        'Wpisuję Identyfikator poborcy
                 oDataRowTytul.Item("DataWplywu") = Me.dtpDataWplywu.Value         'Wpisuję datę wpłaty
                 oDataRowTytul.Item("DataPrzypisu") = Me.dtpDataPrzypisu.Value     'Wpisuję datę przypisu
