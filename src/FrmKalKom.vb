@@ -42,7 +42,7 @@ Public Class FrmKalKom
         Else
             ' Strips the file scheme ("file:\" on Windows, "file:" under Mono) so the path can be
             ' used with File and DataSet calls.
-            sPath = sPath.ToString.Replace("file:\", "").Replace("file:", "")
+            sPath = sPath.Replace("file:\", "").Replace("file:", "")
         End If
 
         ' Must run after sPath is set, because Parametry reads its settings from that directory.
@@ -249,8 +249,8 @@ Public Class FrmKalKom
         sDane = sDane + "        Grupa: " + Me.dudGrupa.Text + ControlChars.NewLine
         ' The picker text is converted back to a date so that the report uses the short date
         ' format.
-        sDane = sDane + "  Data wpływu: " + CDate(Me.dtpDataWplywu.Text).ToShortDateString.ToString + ControlChars.NewLine
-        sDane = sDane + "Data przypisu: " + CDate(Me.dtpDataPrzypisu.Text).ToShortDateString.ToString + ControlChars.NewLine
+        sDane = sDane + "  Data wpływu: " + CDate(Me.dtpDataWplywu.Text).ToShortDateString + ControlChars.NewLine
+        sDane = sDane + "Data przypisu: " + CDate(Me.dtpDataPrzypisu.Text).ToShortDateString + ControlChars.NewLine
         sDane = sDane + "        Kwota: " + Me.tbxKwotaPrzypisu.Text + " zł." + ControlChars.NewLine
         sDane = sDane + "      Odsetki: " + Me.tbxKwotaOdsetek.Text + " zł." + ControlChars.NewLine
         sDane = sDane + "   Upomnienia: " + Me.tbxKosztyUpomnien.Text + " zł." + ControlChars.NewLine

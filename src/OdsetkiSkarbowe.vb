@@ -158,10 +158,10 @@ Public Class OdsetkiSkarbowe
    End Sub
 
    Public Function HistoriaZmianOdsetek() As String
-      Dim sHistoria As New Text.StringBuilder("Historia zmian odsetek.".ToString.PadRight(10) + vbNewLine)
+      Dim sHistoria As New Text.StringBuilder("Historia zmian odsetek.".PadRight(10) + vbNewLine)
       sHistoria.Append(vbNewLine)
-      sHistoria.Append("Data".ToString.PadRight(10) + " | " + "Odsetki".ToString.PadRight(10) + vbNewLine)
-      sHistoria.Append("[Początek]".ToString.PadRight(25, "="c) + vbNewLine)
+      sHistoria.Append("Data".PadRight(10) + " | " + "Odsetki".PadRight(10) + vbNewLine)
+      sHistoria.Append("[Początek]".PadRight(25, "="c) + vbNewLine)
       If JestBazaOdsetek() Then
          ZaladujDSOdsetki()
          Dim i As Integer
@@ -171,7 +171,7 @@ Public Class OdsetkiSkarbowe
             sHistoria.Append(dsOdsetki.Tables("Odsetki").Rows(i).Item("rozpocz").ToString.Substring(0, 10) + " | " + dsOdsetki.Tables("Odsetki").Rows(i).Item("procent").ToString.PadRight(10) + vbNewLine)
          Next
       End If
-      sHistoria.Append("[Koniec]".ToString.PadRight(25, "="c) + vbNewLine)
+      sHistoria.Append("[Koniec]".PadRight(25, "="c) + vbNewLine)
       Return sHistoria.ToString
    End Function
    Public Function OstatniaAktualizacji() As String
@@ -188,7 +188,7 @@ Public Class OdsetkiSkarbowe
       If Globalne.sSystem = "M" Then
 
       Else
-         sAppPath = sAppPath.ToString.Replace("file:\", "").Replace("file:", "")
+         sAppPath = sAppPath.Replace("file:\", "").Replace("file:", "")
       End If
 
       ' Checks the application folder, then Baza, then Bazy, and the first match wins. If none is
