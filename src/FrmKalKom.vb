@@ -105,7 +105,7 @@ Public Class FrmKalKom
         ' Zero or negative amounts skip the calculation, which also keeps the divisions by
         ' dKwotaPrzypisu below away from zero.
         If CDec(Me.tbxKwotaPrzypisu.Text) > 0 Then
-            Dim dInneWydatki, dKosztyUpomnienia, dWplata, dKwotaPrzypisu, dKwotaOdsetek, dProcentOdsetek, dOplataManipulacyjna, dKosztEgzekucyjne, dZaPobranie As Decimal
+            Dim dInneWydatki, dKosztyUpomnienia, dWplata, dKwotaPrzypisu, dKwotaOdsetek, dProcentOdsetek, dZaPobranie As Decimal
             Dim oOdsetkiSkarbowe As OdsetkiSkarbowe
             Try
 
