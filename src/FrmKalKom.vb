@@ -105,7 +105,7 @@ Public Class FrmKalKom
         ' Zero or negative amounts skip the calculation, which also keeps the divisions by
         ' dKwotaPrzypisu below away from zero.
         If CDec(Me.tbxKwotaPrzypisu.Text) > 0 Then
-            Dim dInneWydatki, dKosztyUpomnienia, dWplata, dKwotaPrzypisu, dKwotaOdsetek, dProcentOdsetek, dZaPobranie As Decimal
+            Dim dInneWydatki, dKosztyUpomnienia, dKosztEgzekucyjne, dKwotaPrzypisu, dKwotaOdsetek, dProcentOdsetek, dZaPobranie As Decimal
             Dim oOdsetkiSkarbowe As OdsetkiSkarbowe
             Try
 
@@ -172,7 +172,7 @@ Public Class FrmKalKom
                 tbxRazemNaleznosc.Text = Format(CDec(Me.tbxZaPobranie.Text) + dKosztyUpomnienia, "##,###,##0.00")
                 ' Read back from the text box so that the running total uses the fee after the
                 ' minimum is applied.
-                dWplata = Me.tbxZaPobranie.Text
+                dKosztEgzekucyjne = Me.tbxZaPobranie.Text
 
                 If Me.cbxOplataManipulacyjna.Checked = True Then                 'Licze opłataę manipulacyjna
                     ' Same base as the collection fee, amount plus interest, times its own rate,
@@ -184,13 +184,13 @@ Public Class FrmKalKom
                     Me.tbxOplataManipulacyjna.Text = Format(0, "##0.00")
                 End If
 
-                dWplata = dWplata + CDec(Me.tbxOplataManipulacyjna.Text) 'Dodaję opłatę manipulacyjna
+                dKosztEgzekucyjne = dKosztEgzekucyjne + CDec(Me.tbxOplataManipulacyjna.Text) 'Dodaję opłatę manipulacyjna
 
                 dInneWydatki = CDec(Me.tbxInneWydatkiKalkulator.Text)      'Przepisuje inne wydatki
                 Me.tbxInneWydatkiKoszty.Text = Format(dInneWydatki, "##,###,##0.00")
-                dWplata = dWplata + dInneWydatki      'Dodaje inne wydatki
+                dKosztEgzekucyjne = dKosztEgzekucyjne + dInneWydatki      'Dodaje inne wydatki
                 ' Total enforcement costs are collection fee + handling fee + other expenses.
-                tbxRazemKosztEgzekucyjne.Text = Format(dWplata, "##,###,##0.00")
+                tbxRazemKosztEgzekucyjne.Text = Format(dKosztEgzekucyjne, "##,###,##0.00")
 
                 'Przechodzę do zakładki koszty
                 tbcKalKom.SelectedIndex = 1
