@@ -20,7 +20,6 @@ Partial Class frmLicencja
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Private mainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents tbxCopy As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lblVelriRel As System.Windows.Forms.LinkLabel
@@ -33,7 +32,6 @@ Partial Class frmLicencja
     Friend WithEvents btnOK As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmLicencja))
-        Me.mainMenu1 = New System.Windows.Forms.MainMenu
         Me.tbxCopy = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.lblVelriRel = New System.Windows.Forms.LinkLabel

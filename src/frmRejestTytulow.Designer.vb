@@ -20,11 +20,9 @@ Partial Class frmRejestTytulow
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Private mainMenu1 As System.Windows.Forms.MainMenu
     Friend WithEvents dgdRejestrTytulow As System.Windows.Forms.DataGrid
     Friend WithEvents btnOK As System.Windows.Forms.Button
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-        Me.mainMenu1 = New System.Windows.Forms.MainMenu
         Me.dgdRejestrTytulow = New System.Windows.Forms.DataGrid
         Me.btnOK = New System.Windows.Forms.Button
         Me.SuspendLayout()
